@@ -183,8 +183,8 @@ Public Class GSheetStorage
         If dt IsNot Nothing Then
             If dt.Rows.Count > 0 Then
                 x = True
-                code = dt(0)("CategoryType").ToString()
-                code += String.Format(":{0}", dt(0)("CategoryName").ToString())
+                code = dt.Rows(0)("CategoryType").ToString()
+                code += String.Format(":{0}", dt.Rows(0)("CategoryName").ToString())
             End If
         End If
 
@@ -388,7 +388,7 @@ Public Class GSheetStorage
     End Function
 
     ''' <summary>
-    ''' Returns the name of the first "R" category. With none, dt(0) throws outside the Try, and the
+    ''' Returns the name of the first "R" category. With none, dt.Rows(0) throws outside the Try, and the
     ''' caller's Catch turns this into 0.
     ''' </summary>
     Private Function GetRemovalCate(cate As String)
@@ -398,7 +398,7 @@ Public Class GSheetStorage
         Catch ex As Exception
             Return String.Empty
         End Try
-        Return dt(0)("CategoryName").ToString()
+        Return dt.Rows(0)("CategoryName").ToString()
     End Function
 
     Public Function GetAllContactsByStatus(status As String) As DataTable
