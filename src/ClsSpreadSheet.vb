@@ -306,6 +306,17 @@ Public Class ClsSpreadSheet
         End If
         Return specificTable
     End Function
+    ''' <summary>
+    ''' The API leaves out each row's trailing empty cells; this fills every row up to the header's
+    ''' width with empty text, so a short row is read like any other.
+    ''' </summary>
+    Private Shared Sub FillShortRows(ByVal values As IList(Of IList(Of Object)))
+        For Each row As IList(Of Object) In values
+            While row.Count < values(0).Count
+                row.Add(String.Empty)
+            End While
+        Next
+    End Sub
     Private Sub checkPermission(ByVal message As String)
         ' Only messages containing lowercase "permission" show the warning; every other failure
         ' produces no message here.
@@ -381,6 +392,7 @@ Public Class ClsSpreadSheet
             Dim response As ValueRange = request.Execute()
             Dim values As IList(Of IList(Of Object)) = response.Values
             If values IsNot Nothing AndAlso values.Count > 0 Then
+                FillShortRows(values)
                 Try
                     For Each _col As Object In values(0)
                         table.Columns.Add(CType(_col, String), GetType(String))
@@ -388,9 +400,8 @@ Public Class ClsSpreadSheet
                     If table.Columns.Count > 0 Then
                         For index = 1 To values.Count - 1
                             If values(index)(2).ToString() = cate Then
-                                ' Matching rows must have eleven cells (A to K) and the header
-                                ' eleven columns, so range has to cover at least A:K. Otherwise
-                                ' the scan stops at that row.
+                                ' Copies eleven cells (A to K), so range has to cover at least
+                                ' A:K; a shorter row was filled with empty cells.
                                 table.Rows.Add(values(index)(0), values(index)(1), values(index)(2), values(index)(3), values(index)(4), values(index)(5), values(index)(6), values(index)(7), values(index)(8), values(index)(9), values(index)(10))
                             End If
                         Next
@@ -413,6 +424,7 @@ Public Class ClsSpreadSheet
             Dim response As ValueRange = request.Execute()
             Dim values As IList(Of IList(Of Object)) = response.Values
             If values IsNot Nothing AndAlso values.Count > 0 Then
+                FillShortRows(values)
                 Try
                     For Each _col As Object In values(0)
                         table.Columns.Add(CType(_col, String), GetType(String))
@@ -516,6 +528,7 @@ Public Class ClsSpreadSheet
             Dim response As ValueRange = request.Execute()
             Dim values As IList(Of IList(Of Object)) = response.Values
             If values IsNot Nothing AndAlso values.Count > 0 Then
+                FillShortRows(values)
                 Try
                     For Each _col As Object In values(0)
                         table.Columns.Add(CType(_col, String), GetType(String))
@@ -525,8 +538,7 @@ Public Class ClsSpreadSheet
                             ' Only the first non-empty field is used, in this order: RuleName
                             ' (column A), RuleKeyword (B), Operand (C), RuleStatus (D),
                             ' RuleMessage (E), RuleCate (G). Matching is a case-sensitive
-                            ' substring test, and with every field empty no row is returned. Each
-                            ' added row needs seven cells; a shorter one ends the scan.
+                            ' substring test, and with every field empty no row is returned.
                             If Not String.IsNullOrEmpty(rules.RuleName) Then
                                 Dim isExists As Boolean = values(index)(0).ToString().Contains(rules.RuleName)
                                 If isExists = True Then table.Rows.Add(values(index)(0), values(index)(1), values(index)(2), values(index)(3), values(index)(4), values(index)(5), values(index)(6))
@@ -606,10 +618,11 @@ Public Class ClsSpreadSheet
         Dim table As New DataTable
         ' Define request parameters.
         Try
-            Dim request As SpreadsheetsResource.ValuesResource.GetRequest = Me.service.Spreadsheets.Values.Get(My.Settings.SpreadSheetId, "Categories!A:E")
+            Dim request As SpreadsheetsResource.ValuesResource.GetRequest = Me.service.Spreadsheets.Values.Get(My.Settings.SpreadSheetId, "Categories!A:F")
             Dim response As ValueRange = request.Execute()
             Dim values As IList(Of IList(Of Object)) = response.Values
             If values IsNot Nothing AndAlso values.Count > 0 Then
+                FillShortRows(values)
                 Try
                     For Each _col As Object In values(0)
                         table.Columns.Add(CType(_col, String), GetType(String))
@@ -617,17 +630,17 @@ Public Class ClsSpreadSheet
                     If table.Columns.Count > 0 Then
                         For index = 1 To values.Count - 1
                             ' The first non-empty field wins: CategoryName (column B),
-                            ' CategoryType (C), CateStatus (E). Matching is a case-sensitive
-                            ' substring test, and each added row needs five cells.
+                            ' CategoryType (D), CateStatus (F). Matching is a case-sensitive
+                            ' substring test.
                             If Not String.IsNullOrEmpty(cate.CategoryName) Then
                                 Dim isExists As Boolean = values(index)(1).ToString().Contains(cate.CategoryName)
-                                If isExists = True Then table.Rows.Add(values(index)(0), values(index)(1), values(index)(2), values(index)(3), values(index)(4))
+                                If isExists = True Then table.Rows.Add(values(index)(0), values(index)(1), values(index)(2), values(index)(3), values(index)(4), values(index)(5))
                             ElseIf Not String.IsNullOrEmpty(cate.CategoryType) Then
-                                Dim isExists As Boolean = values(index)(2).ToString().Contains(cate.CategoryType)
-                                If isExists = True Then table.Rows.Add(values(index)(0), values(index)(1), values(index)(2), values(index)(3), values(index)(4))
+                                Dim isExists As Boolean = values(index)(3).ToString().Contains(cate.CategoryType)
+                                If isExists = True Then table.Rows.Add(values(index)(0), values(index)(1), values(index)(2), values(index)(3), values(index)(4), values(index)(5))
                             ElseIf Not String.IsNullOrEmpty(cate.CateStatus) Then
-                                Dim isExists As Boolean = values(index)(4).ToString().Contains(cate.CateStatus)
-                                If isExists = True Then table.Rows.Add(values(index)(0), values(index)(1), values(index)(2), values(index)(3), values(index)(4))
+                                Dim isExists As Boolean = values(index)(5).ToString().Contains(cate.CateStatus)
+                                If isExists = True Then table.Rows.Add(values(index)(0), values(index)(1), values(index)(2), values(index)(3), values(index)(4), values(index)(5))
                             End If
                         Next
                     End If
@@ -648,6 +661,7 @@ Public Class ClsSpreadSheet
             Dim response As ValueRange = request.Execute()
             Dim values As IList(Of IList(Of Object)) = response.Values
             If values IsNot Nothing AndAlso values.Count > 0 Then
+                FillShortRows(values)
                 Try
                     For Each _col As Object In values(0)
                         table.Columns.Add(CType(_col, String), GetType(String))
@@ -656,8 +670,7 @@ Public Class ClsSpreadSheet
                         For index = 1 To values.Count - 1
                             ' Only the first non-empty field is used, in this order: CellNumber
                             ' (column A), Name (B), Category (C), CellNote (F), Status (E).
-                            ' Matching is a case-sensitive substring test. Each added row needs
-                            ' six cells.
+                            ' Matching is a case-sensitive substring test.
                             If Not String.IsNullOrEmpty(cnts.CellNumber) Then
                                 Dim isExists As Boolean = values(index)(0).ToString().Contains(cnts.CellNumber)
                                 ' The first four criteria also require status exactly "Y",
@@ -697,6 +710,7 @@ Public Class ClsSpreadSheet
             Dim response As ValueRange = request.Execute()
             Dim values As IList(Of IList(Of Object)) = response.Values
             If values IsNot Nothing AndAlso values.Count > 0 Then
+                FillShortRows(values)
                 Try
                     For Each _col As Object In values(0)
                         table.Columns.Add(CType(_col, String), GetType(String))

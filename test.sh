@@ -1,0 +1,7 @@
+#!/usr/bin/env bash
+# Builds the program and its tests and runs the tests under Mono (needs an X display: see .ci/run).
+set -e
+cd "$(dirname "$0")"
+dotnet build tests/WBSenderPro.Tests.vbproj -nologo -v q
+MONO_IOMAP=all mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+    tests/bin/Debug/net48/WBSenderPro.Tests.dll -noshadow
