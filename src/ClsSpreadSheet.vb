@@ -257,9 +257,9 @@ Public Class ClsSpreadSheet
                         Try
                             table.Rows.Add(values(index)(0), values(index)(1), values(index)(2), values(index)(3), values(index)(4), values(index)(5), index + 1)
                         Catch ex As Exception
-                            ' Retry for a row without a sixth cell: its five cells followed by the
-                            ' row number.
-                            table.Rows.Add(values(index)(0), values(index)(1), values(index)(2), values(index)(3), values(index)(4), index + 1)
+                            ' Retry for a row without a sixth cell: its five cells, an empty sixth
+                            ' and the row number.
+                            table.Rows.Add(values(index)(0), values(index)(1), values(index)(2), values(index)(3), values(index)(4), String.Empty, index + 1)
                         End Try
                     End If
                 Next

@@ -33,6 +33,14 @@ Public Class ReaderTests
     End Function
 
     <Fact>
+    Public Async Function AContactWithoutANoteOpensForANoteWithAnEmptyNote() As Task
+        Dim storage = Await FilledSheet()
+        Dim dt = storage.getSelectedCellNumber("111@c.us")
+        Assert.Equal({""}, Column(dt, "CellNote"))
+        Assert.Equal({"2"}, Column(dt, "index"))
+    End Function
+
+    <Fact>
     Public Async Function AllContactsListsEveryRow() As Task
         Dim storage = Await FilledSheet()
         Assert.Equal({"Y", "Y", "N"}, Column(storage.GetAllContactsByStatus(String.Empty), "Status"))
