@@ -8,13 +8,7 @@ Imports System.Text
 <ProgId("Excel.Application")>
 Public Class Application
     Private Shared bookCount As Integer
-    Private ReadOnly books As New Workbooks
-
-    Public ReadOnly Property Workbooks As Workbooks
-        Get
-            Return books
-        End Get
-    End Property
+    Public ReadOnly Property Workbooks As New Workbooks
 
     Public ReadOnly Property Cells As New Range
     Public ReadOnly Property Selection As New Range
@@ -29,10 +23,10 @@ Public Class Application
         End Get
         Set(value As Boolean)
             _visible = value
-            If value AndAlso books.Active IsNot Nothing Then
+            If value AndAlso Workbooks.Active IsNot Nothing Then
                 bookCount += 1
                 Dim file = Path.Combine(Path.GetTempPath(), "Book" & bookCount & ".csv")
-                books.Active.ActiveSheet.WriteCsv(file)
+                Workbooks.Active.ActiveSheet.WriteCsv(file)
                 Console.WriteLine(file)
             End If
         End Set

@@ -18,18 +18,15 @@ Namespace Google.Apis.Sheets.v4.Data
     End Class
 
     Public Class UpdateValuesResponse
-        Public Property UpdatedRange As String
     End Class
 
     Public Class AppendValuesResponse
-        Public Property TableRange As String
     End Class
 
     Public Class ClearValuesRequest
     End Class
 
     Public Class ClearValuesResponse
-        Public Property ClearedRange As String
     End Class
 
     Public Class BatchUpdateSpreadsheetRequest
@@ -37,7 +34,6 @@ Namespace Google.Apis.Sheets.v4.Data
     End Class
 
     Public Class BatchUpdateSpreadsheetResponse
-        Public Property SpreadsheetId As String
     End Class
 
     Public Class Request

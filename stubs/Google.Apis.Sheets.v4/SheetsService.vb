@@ -64,7 +64,7 @@ Namespace Google.Apis.Sheets.v4
                     sheet.Rows.RemoveRange(first, Math.Min(range.EndIndex.Value, sheet.Rows.Count) - first)
                     sheet.Save()
                 Next
-                Return New BatchUpdateSpreadsheetResponse With {.SpreadsheetId = SpreadsheetId}
+                Return New BatchUpdateSpreadsheetResponse
             End Function
         End Class
 
@@ -115,7 +115,7 @@ Namespace Google.Apis.Sheets.v4
                 Public Function ExecuteAsync() As Task(Of UpdateValuesResponse)
                     Dim sheet As New LocalSheet(SpreadsheetId, Range)
                     sheet.Write(sheet.Row1, Body.Values)
-                    Return Task.FromResult(New UpdateValuesResponse With {.UpdatedRange = Range})
+                    Return Task.FromResult(New UpdateValuesResponse)
                 End Function
             End Class
 
@@ -132,7 +132,7 @@ Namespace Google.Apis.Sheets.v4
                 Public Function ExecuteAsync() As Task(Of AppendValuesResponse)
                     Dim sheet As New LocalSheet(SpreadsheetId, Range)
                     sheet.Write(sheet.RowAfterTable(), Body.Values)
-                    Return Task.FromResult(New AppendValuesResponse With {.TableRange = Range})
+                    Return Task.FromResult(New AppendValuesResponse)
                 End Function
             End Class
 
@@ -147,7 +147,7 @@ Namespace Google.Apis.Sheets.v4
                         Next
                     Next
                     sheet.Save()
-                    Return Task.FromResult(New ClearValuesResponse With {.ClearedRange = Range})
+                    Return Task.FromResult(New ClearValuesResponse)
                 End Function
             End Class
         End Class
