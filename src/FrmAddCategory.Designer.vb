@@ -187,7 +187,7 @@ Partial Class FrmAddCategory
         'lstCate
         '
         Me.lstCate.BackColor = System.Drawing.SystemColors.ButtonHighlight
-        Me.lstCate.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.colID, Me.colName, Me.ColumnHeader1, Me.colDate, Me.colType})
+        Me.lstCate.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.colID, Me.colName, Me.ColumnHeader1, Me.colType, Me.colDate})
         Me.lstCate.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lstCate.FullRowSelect = True
         Me.lstCate.GridLines = True

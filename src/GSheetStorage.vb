@@ -38,7 +38,7 @@ Public Class GSheetStorage
                         ' A "G" category adds the sender to that category unless they are already
                         ' in it. An "R" category moves the sender out.
                         If bg(0).ToUpper = "G" Then
-                            If Not isContactExistsInSameCate(li.Tag.ToString().Trim(), li.SubItems(2).Text.Trim().Replace("+", "")) Then
+                            If Not isContactExistsInSameCate(li.Tag.ToString().Trim(), bg(1)) Then
                                 saveRemoveContactByCategory(li, "save", bg(1))
                             End If
                         ElseIf bg(0).ToUpper = "R" Then
@@ -116,7 +116,7 @@ Public Class GSheetStorage
     ''' </summary>
     Friend Function GetAllActiveContacts() As DataTable
         Dim lstTableB As New DataTable
-        lstTableB = spSheet.ReadEntries("Contacts!A:D", "Y", "status")
+        lstTableB = spSheet.ReadEntries("Contacts!A:E", "Y", "status")
         Return lstTableB
     End Function
 
@@ -281,7 +281,7 @@ Public Class GSheetStorage
     Friend Function getDefaultCate() As String
         Dim cate As String
         Try
-            Dim dt = spSheet.ReadEntries("Categories!A:E", "Y", "Status")
+            Dim dt = spSheet.ReadEntries("Categories!A:F", "Y", "Status")
             cate = dt.Rows(0)(1).ToString()
         Catch ex As Exception
             cate = Nothing
@@ -302,7 +302,7 @@ Public Class GSheetStorage
     Friend Function GetAllActiveCategories() As DataTable
         Dim dt As DataTable = Nothing
         Try
-            dt = spSheet.ReadEntries("Categories!A:E", "Y", "Status")
+            dt = spSheet.ReadEntries("Categories!A:F", "Y", "Status")
 
         Catch ex As Exception
             dt = Nothing
@@ -468,7 +468,7 @@ Public Class GSheetStorage
     ''' </summary>
     Friend Async Function deleteCate(cateDetails As MessageDetailsModel) As Task(Of Integer)
         Dim dt = spSheet.ReadEntries("Categories!A:E", cateDetails.CategoryName, "CategoryName")
-        Dim range = String.Format("Categories!A{0}:E{1}", dt.Rows(0)("index").ToString(), dt.Rows(0)("index").ToString())
+        Dim range = String.Format("Categories!A{0}:F{1}", dt.Rows(0)("index").ToString(), dt.Rows(0)("index").ToString())
         Return Await spSheet.DeleteEntry(range)
     End Function
     ''' <summary>

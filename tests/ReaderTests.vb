@@ -59,9 +59,16 @@ Public Class ReaderTests
         Dim storage = Await FilledSheet()
         Assert.Equal({"Leave"}, Column(storage.GetSearchedCategories(New MessageDetailsModel With {.CategoryName = "Leave"}), "CategoryName"))
         Assert.Equal({"Leave"}, Column(storage.GetSearchedCategories(New MessageDetailsModel With {.CategoryType = "R"}), "CategoryName"))
-        ' The deleted category's row keeps its status in column F, so it matches too.
-        Dim active = storage.GetSearchedCategories(New MessageDetailsModel With {.CateStatus = "Y"})
-        Assert.Equal({"Friends", "", "Leave"}, Column(active, "CategoryName"))
-        Assert.Equal({"Y", "Y", "Y"}, Column(active, "Status"))
+    End Function
+
+    <Fact>
+    Public Async Function OnlyActiveCategoriesAndContactsAreListedAndADeletedCategoryIsGone() As Task
+        Dim storage = Await FilledSheet()
+        Await storage.SaveCategory(New MessageDetailsModel With {.MessageID = 4, .CategoryName = "Old", .CategoryType = "G", .CateStatus = "N"})
+        Assert.Equal("Friends", storage.getDefaultCate())
+        Assert.Equal({"Friends", "Leave"}, Column(storage.GetAllActiveCategories(), "CategoryName"))
+        Assert.Equal({"111@c.us", "222@c.us"}, Column(storage.GetAllActiveContacts(), "CellNumber"))
+        Await storage.deleteCate(New MessageDetailsModel With {.CategoryName = "Friends"})
+        Assert.Equal({"Leave"}, Column(storage.GetSearchedCategories(New MessageDetailsModel With {.CateStatus = "Y"}), "CategoryName"))
     End Function
 End Class

@@ -81,6 +81,11 @@ Public Class StorageTests
         Assert.Equal({"Leave"}, Column(dt, "Category"))
         Assert.Equal({"N"}, Column(dt, "Status"))
         Assert.Empty(storage.SearchForKeyContact("join", 1).Rows)
+        Await storage.SaveContacts(Contact("222@c.us", "Eli", "Friends", "old friend"))
+        storage.savingMsgsContacts(Received("222@c.us", "", "join"))
+        dt = storage.getSelectedCellNumber("222@c.us")
+        Assert.Equal({"Eli"}, Column(dt, "Name"))
+        Assert.Equal({"old friend"}, Column(dt, "CellNote"))
     End Function
 
     <Fact>
