@@ -109,14 +109,14 @@ Public Class FormDBSetUp
                         MessageBox.Show("Google sheet deleted successfully.", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         restartApplication()
                     Catch ex As Exception
-                        MessageBox.Show("Something went wrong! \n" & ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show("Something went wrong!" & vbNewLine & ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                     End Try
 
 
                 End If
             Else
-                MessageBox.Show("Sorry!\nDefault database not found.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Sorry!" & vbNewLine & "Default database not found.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
             ' This overrides the button's own Cancel result, so the caller sees OK after any path
             ' through here.

@@ -26,7 +26,7 @@ Public Class FormMessagesHistory
             Dim item As ListViewItem
 
 
-            If dt.Rows.Count > 0 Then
+            If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
                 ' Old results are replaced only when the new search returns rows. The no-rows
                 ' branch clears the list itself.
                 ListReceivedMessages.Items.Clear()
@@ -92,7 +92,7 @@ Public Class FormMessagesHistory
             ObjExcel.Cells.Select()
             ObjExcel.Cells.EntireColumn.AutoFit()
             ObjExcel.Cells.EntireRow.AutoFit()
-            ObjExcel.Range("A1:B1").Select()
+            ObjExcel.Range("A1:C1").Select()
             ObjExcel.Selection.Font.Bold = True
             ObjExcel.Range("A1").Select()
             ' The workbook is shown but never saved; saving is left to the user.
@@ -135,6 +135,7 @@ Public Class FormMessagesHistory
                 tables.WriteXml(IO.Path.ChangeExtension(strFileName, ".xml"), XmlWriteMode.WriteSchema)
                 MsgBox("Success" & vbNewLine & "All messages has been exported to xml file", vbInformation, "Success")
             Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
 
 

@@ -16,11 +16,9 @@ Public Class FrmAddCategory
 
         If Not dt Is Nothing Then
 
-            ' The list is cleared only when rows come back. An empty table or Nothing leaves the
-            ' previous items on screen.
+            ' An empty table clears the list, so a deleted last category leaves the screen too.
+            Me.lstCate.Items.Clear()
             If (dt.Rows.Count > 0) Then
-
-                Me.lstCate.Items.Clear()
 
                 For Each row As DataRow In dt.Rows
 

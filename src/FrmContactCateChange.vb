@@ -181,9 +181,9 @@ Public Class FrmContactCateChange
                         ' was loaded.
                         sw.CellNumber = item.SubItems(1).Text
                         sw.CreatedDate = Date.Now
-                        ' result is overwritten on every call, so the success message and closing
-                        ' depend only on the value returned by the last update.
-                        result = Await dbServices.updateContactsCateg(sw)
+                        ' result counts the updates made, so one that lands is reported even if a
+                        ' later one fails.
+                        result += Await dbServices.updateContactsCateg(sw)
 
                     Next
                 Else

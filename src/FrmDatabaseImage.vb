@@ -21,7 +21,7 @@ Public Class FrmDatabaseImage
         Dim contacts As Contacts = GetContactsValues()
         Dim dt As New DataTable
         dt = dbServices.GetSearchedContacts(contacts)
-        If Not IsNothing(dt) And dt.Rows.Count > 0 Then
+        If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
             LoadItemsToList(dt)
         Else
             MsgBox("Data not found!", MsgBoxStyle.Exclamation + vbOKCancel, Application.ProductName)
@@ -117,7 +117,7 @@ Public Class FrmDatabaseImage
         msgDetails.CateStatus = IIf(rdCateStatus.Checked, txtCategorySearch.Text.Trim(), String.Empty)
         Dim dt As New DataTable
         dt = dbServices.GetSearchedCategories(msgDetails)
-        If Not IsNothing(dt) And dt.Rows.Count > 0 Then
+        If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
             LoadCategoriesToList(dt)
         Else
             MsgBox("Data not found!", MsgBoxStyle.Exclamation + vbOKCancel, Application.ProductName)
@@ -154,7 +154,7 @@ Public Class FrmDatabaseImage
         rulesModel.RuleMessage = IIf(rdRuleMsg.Checked, txtRuleSearch.Text.Trim(), String.Empty)
         Dim dt As New DataTable
         dt = dbServices.GetSearchedRules(rulesModel)
-        If Not IsNothing(dt) And dt.Rows.Count > 0 Then
+        If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
             LoadItemsToRulesList(dt)
         Else
             MsgBox("Data not found!", MsgBoxStyle.Exclamation + vbOKCancel, Application.ProductName)
@@ -196,7 +196,7 @@ Public Class FrmDatabaseImage
         msgDetails.CateName = IIf(rdMsgCetName.Checked, txtMessagesSearch.Text.Trim(), String.Empty)
         Dim dt As New DataTable
         dt = dbServices.GetSearchedMessages(msgDetails)
-        If Not IsNothing(dt) And dt.Rows.Count > 0 Then
+        If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
             LoadMessagesToList(dt)
         Else
             MsgBox("Data not found!", MsgBoxStyle.Exclamation + vbOKCancel, Application.ProductName)
@@ -371,7 +371,7 @@ Public Class FrmDatabaseImage
                 dtLogs.WriteXml(fileName, System.Data.XmlWriteMode.WriteSchema)
                 MsgBox("Success" + vbNewLine + "All messages has been exported to xml file", MsgBoxStyle.Information, "Success")
             Catch ex As Exception
-
+                MsgBox(ex.Message)
             End Try
         End If
 
@@ -499,8 +499,9 @@ Public Class FrmDatabaseImage
                     value = lstContacts.SelectedItems(0).SubItems(1).Text.Trim() + "@g.us"
                 End If
 
-                ' The full ID is rebuilt from the list row's type. Removing the row afterwards
-                ' depends on the row still being selected once the Await returns.
+                ' The full ID is rebuilt from the list row's type. The row is kept before the Await,
+                ' so a selection changed meanwhile does not change the row removed.
+                Dim selected As ListViewItem = lstContacts.SelectedItems(0)
                 Dim dtCnt As DataTable = spSheet.getAllContactsByCell(value)
                 If dtCnt.Rows.Count > 0 Then
                     ' The row position comes from the "index" column of the first match only. The
@@ -511,13 +512,11 @@ Public Class FrmDatabaseImage
                     Dim delResult1 As Integer = Await dbServices.DeleteContact(startFrom, countNo1)
                     If delResult1 > 0 Then
                         MsgBox(value.Replace("@c.us", "").Replace("@g.us", "") + vbNewLine + "Deleted Successfully!")
-                        ' The selection is read again after the Await, so the row removed here is
-                        ' whatever is selected at that moment.
-                        lstContacts.Items.Remove(lstContacts.SelectedItems(0))
+                        lstContacts.Items.Remove(selected)
                     End If
                 End If
             Catch ex As Exception
-                MsgBox(ex.Message, vbObjectError + 1, ModuleConfig.ApplicationTitle)
+                MsgBox(ex.Message, MsgBoxStyle.Critical, ModuleConfig.ApplicationTitle)
             End Try
         End If
     End Sub
@@ -561,9 +560,10 @@ Public Class FrmDatabaseImage
             End If
             ' Blocking goes through DeleteContacts with the full suffixed ID. The row leaves the
             ' list only when the result is above zero.
+            Dim selected As ListViewItem = lstContacts.SelectedItems(0)
             Dim result As Integer = Await dbServices.DeleteContacts(strNo)
             If result > 0 Then
-                lstContacts.Items.Remove(lstContacts.SelectedItems(0))
+                lstContacts.Items.Remove(selected)
                 MsgBox("Blocked Successfully!")
             End If
         End If

@@ -440,7 +440,7 @@ Public Class GSheetStorage
         ls.Add(msgDetails.CategoryType)
         ls.Add(DateTime.Now.ToString("dd-MMM-yyyy"))
         ls.Add(msgDetails.CateStatus)
-        Dim RangeSave = "Categories!A2:E"
+        Dim RangeSave = "Categories!A2:F"
         Dim cateSaved = Await spSheet.CreateEntry(RangeSave, ls)
         Return cateSaved
     End Function

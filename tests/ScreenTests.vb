@@ -27,4 +27,21 @@ Public Class ScreenTests
         Assert.Equal({"תאריך,שולח,הודעה", "15-Dec-2026,972500000001@c.us,""Hello, """"all""""""", "16-Dec-2026,972500000002@c.us,Bye"},
                      File.ReadAllLines(output.ToString().Trim()))
     End Sub
+
+    <Fact>
+    Public Sub SearchesOnASheetThatCannotBeReadSayNothingWasFound()
+        NewSheet()
+        Settings.SpreadSheetId = "missing"
+        Dim images As New FrmDatabaseImage
+        images.Show()
+        images.rdStatus.Checked = True
+        images.txtContactsSearching.Text = "Y"
+        Dim history As New FormMessagesHistory
+        history.Show()
+        history.txtSearch.Text = "hi"
+        Assert.Single(Dismissed(Sub() images.btnContactsSearch.PerformClick()))
+        Assert.Single(Dismissed(Sub() history.btnOk.PerformClick()))
+        images.Close()
+        history.Close()
+    End Sub
 End Class

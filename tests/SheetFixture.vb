@@ -40,4 +40,20 @@ Friend Module SheetFixture
     Friend Function Column(table As DataTable, name As String) As String()
         Return table.Rows.Cast(Of DataRow)().Select(Function(r) r(name).ToString()).ToArray()
     End Function
+
+    ''' <summary>Runs a screen's handler, closing each message box it shows; returns their captions.</summary>
+    Friend Function Dismissed(handler As Action) As List(Of String)
+        Dim captions As New List(Of String)
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                           captions.Add(box.Text)
+                                           box.Close()
+                                       Next
+                                   End Sub
+            timer.Start()
+            handler()
+        End Using
+        Return captions
+    End Function
 End Module
