@@ -4,7 +4,6 @@ Imports Google.Apis.Auth.OAuth2
 Imports Google.Apis.Services
 Imports Google.Apis.Sheets.v4
 Imports Google.Apis.Sheets.v4.Data
-Imports Newtonsoft.Json
 ''' <summary>
 ''' Wraps one SheetsService for the spreadsheet whose ID is in My.Settings.SpreadSheetId. Readers
 ''' treat the first returned row as column headers and address cells by fixed position. They build
@@ -37,9 +36,7 @@ Public Class ClsSpreadSheet
         ' missing file makes the constructor throw.
         Dim credentialsPath = Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location) + "\SheetCredentials\wbsernderpr.json"
         Using stream As New FileStream(credentialsPath, FileMode.Open, FileAccess.Read)
-            Dim credential = GoogleCredential.FromStream(stream).CreateScoped(_scopes)
-            Return credential
-            ' Use the credential for making API requests
+            Return GoogleCredential.FromStream(stream).CreateScoped(_scopes)
         End Using
     End Function
 
@@ -48,16 +45,14 @@ Public Class ClsSpreadSheet
     ''' not caught.
     ''' </summary>
     Public Function getAllActiveSheetName() As List(Of String)
-        Dim _range As New List(Of String)
         Dim allSheetNames As New List(Of String)
-        Dim _IncludeGridDAta As Boolean = False
         ' With no ranges and no grid data, only sheet metadata is fetched, not cell values.
         Dim request As SpreadsheetsResource.GetRequest = Me.service.Spreadsheets.Get(My.Settings.SpreadSheetId)
-        request.Ranges = _range
-        request.IncludeGridData = _IncludeGridDAta
+        request.Ranges = New List(Of String)
+        request.IncludeGridData = False
         Dim response As Data.Spreadsheet = request.Execute()
         For Each sht As Sheet In response.Sheets
-            allSheetNames.Add(sht.Properties.Title.ToString())
+            allSheetNames.Add(sht.Properties.Title)
         Next
         Return allSheetNames
     End Function
@@ -103,17 +98,17 @@ Public Class ClsSpreadSheet
         End Try
         Return table
     End Function
-    Public Function getAllCells(ByVal shhetName As String) As List(Of String)
+    Public Function getAllCells(ByVal sheetName As String) As List(Of String)
         Dim cells As New List(Of String)
-        Dim _range As String = shhetName & "!A1:Z"
+        Dim _range As String = sheetName & "!A1:Z"
         Dim request As SpreadsheetsResource.ValuesResource.GetRequest = Me.service.Spreadsheets.Values.Get(My.Settings.SpreadSheetId, _range)
         Dim response As ValueRange = request.Execute()
         Dim values As IList(Of IList(Of Object)) = response.Values
         If values IsNot Nothing AndAlso values.Count > 0 Then
             cells.Clear()
             For Each row As IList(Of Object) In values
-                For Each obb As Object In row
-                    cells.Add(CType(obb, String))
+                For Each cell As Object In row
+                    cells.Add(CType(cell, String))
                 Next
                 ' Stops after the first row, so only the header cells are returned, at most 26
                 ' (columns A to Z). An empty sheet gives an empty list.
@@ -352,7 +347,6 @@ Public Class ClsSpreadSheet
         Return rowIndex
     End Function
     Friend Function ReadContactWithSameCategory(ByVal range As String, ByVal cell As String, ByVal cate As String) As DataTable
-        Dim cont As Integer = 0
         Dim table As New DataTable
         ' Define request parameters.
         Try
@@ -379,12 +373,10 @@ Public Class ClsSpreadSheet
             End If
         Catch ex As Exception
             checkPermission(ex.Message)
-            cont = 0
         End Try
         Return table
     End Function
     Friend Function ReadContactWithCategory(ByVal range As String, ByVal cate As String) As DataTable
-        Dim cont As Integer = 0
         Dim table As New DataTable
         ' Define request parameters.
         Try
@@ -411,12 +403,10 @@ Public Class ClsSpreadSheet
             End If
         Catch ex As Exception
             checkPermission(ex.Message)
-            cont = 0
         End Try
         Return table
     End Function
     Friend Function ReadActiveContactWithCategory(ByVal range As String, ByVal cate As String) As DataTable
-        Dim cont As Integer = 0
         Dim table As New DataTable
         ' Define request parameters.
         Try
@@ -450,7 +440,6 @@ Public Class ClsSpreadSheet
             End If
         Catch ex As Exception
             checkPermission(ex.Message)
-            cont = 0
         End Try
         Return table
     End Function
@@ -470,7 +459,6 @@ Public Class ClsSpreadSheet
                     table.Columns.Add("Index", GetType(String))
                     If table.Columns.Count > 0 Then
                         For i = 1 To values.Count - 1
-                            Dim _tempCell As String = values(i)(0).ToString()
                             ' Every row whose column A equals the number is returned, not only the
                             ' first. Its 1-based sheet row goes in the Index column, for example 5
                             ' for values(4).
@@ -702,7 +690,6 @@ Public Class ClsSpreadSheet
         Return table
     End Function
     Friend Function GetAllContactsByStatus(ByVal status As String) As DataTable
-        Dim cont As Integer = 0
         Dim table As New DataTable
         ' Define request parameters.
         Try
@@ -733,22 +720,19 @@ Public Class ClsSpreadSheet
             End If
         Catch ex As Exception
             checkPermission(ex.Message)
-            cont = 0
         End Try
         Return table
     End Function
     Private Function GetSheetIdByName(ByVal sheetName As String) As Integer
-        Dim _range As New List(Of String)
-        Dim _IncludeGridDAta As Boolean = False
         Dim sheetId As Integer
         Dim request As SpreadsheetsResource.GetRequest = Me.service.Spreadsheets.Get(My.Settings.SpreadSheetId)
-        request.Ranges = _range
-        request.IncludeGridData = _IncludeGridDAta
+        request.Ranges = New List(Of String)
+        request.IncludeGridData = False
         Dim response As Data.Spreadsheet = request.Execute()
         For Each sheet As Sheet In response.Sheets
             ' The title match ignores case.
-            If sheet.Properties.Title.ToString().ToUpper() = sheetName.ToUpper() Then
-                sheetId = sheet.Properties.SheetId.ToString()
+            If sheet.Properties.Title.ToUpper() = sheetName.ToUpper() Then
+                sheetId = sheet.Properties.SheetId
                 Exit For
             End If
         Next
@@ -758,14 +742,14 @@ Public Class ClsSpreadSheet
     Public Async Function UpdateEntry(ByVal range As String, ByVal oblist As List(Of Object)) As Task(Of Integer)
         Try
             ' Define request parameters.
-            Dim Cvv = New ValueRange()
-            Cvv.Values = New List(Of IList(Of Object))() From { oblist }
-            Dim request As SpreadsheetsResource.ValuesResource.UpdateRequest = Me.service.Spreadsheets.Values.Update(Cvv, My.Settings.SpreadSheetId, range)
+            Dim body = New ValueRange()
+            body.Values = New List(Of IList(Of Object))() From { oblist }
+            Dim request As SpreadsheetsResource.ValuesResource.UpdateRequest = Me.service.Spreadsheets.Values.Update(body, My.Settings.SpreadSheetId, range)
             ' USER_ENTERED parses values as if typed into the sheet, so numbers, dates and
             ' formulas beginning with "=" are converted rather than stored as text. Returns 1 on
             ' success and 0 on failure; exceptions never reach the caller.
             request.ValueInputOption = SpreadsheetsResource.ValuesResource.UpdateRequest.ValueInputOptionEnum.USERENTERED
-            Dim response As Data.UpdateValuesResponse = Await request.ExecuteAsync()
+            Await request.ExecuteAsync()
             Return 1
         Catch ex As Exception
             checkPermission(ex.Message)
@@ -775,13 +759,13 @@ Public Class ClsSpreadSheet
     Public Async Function CreateEntry(ByVal range As String, ByVal oblist As List(Of Object)) As Task(Of Integer)
         Try
             ' Define request parameters.
-            Dim Cvv = New ValueRange()
-            Cvv.Values = New List(Of IList(Of Object))() From { oblist }
+            Dim body = New ValueRange()
+            body.Values = New List(Of IList(Of Object))() From { oblist }
             ' Append writes after the last row of the table found in range rather than overwriting
             ' it; oblist is one row.
-            Dim request As SpreadsheetsResource.ValuesResource.AppendRequest = Me.service.Spreadsheets.Values.Append(Cvv, My.Settings.SpreadSheetId, range)
+            Dim request As SpreadsheetsResource.ValuesResource.AppendRequest = Me.service.Spreadsheets.Values.Append(body, My.Settings.SpreadSheetId, range)
             request.ValueInputOption = SpreadsheetsResource.ValuesResource.AppendRequest.ValueInputOptionEnum.USERENTERED
-            Dim response As Data.AppendValuesResponse = Await request.ExecuteAsync()
+            Await request.ExecuteAsync()
             Return 1
         Catch ex As Exception
             checkPermission(ex.Message)
@@ -791,12 +775,12 @@ Public Class ClsSpreadSheet
     Public Async Function CreateRangeEntry(ByVal range As String, ByVal oblist As List(Of IList(Of Object))) As Task(Of Integer)
         Try
             ' Define request parameters.
-            Dim Cvv = New ValueRange()
+            Dim body = New ValueRange()
             ' Each inner list is one row, and all rows are appended in one request.
-            Cvv.Values = oblist
-            Dim request As SpreadsheetsResource.ValuesResource.AppendRequest = Me.service.Spreadsheets.Values.Append(Cvv, My.Settings.SpreadSheetId, range)
+            body.Values = oblist
+            Dim request As SpreadsheetsResource.ValuesResource.AppendRequest = Me.service.Spreadsheets.Values.Append(body, My.Settings.SpreadSheetId, range)
             request.ValueInputOption = SpreadsheetsResource.ValuesResource.AppendRequest.ValueInputOptionEnum.USERENTERED
-            Dim response As Data.AppendValuesResponse = Await request.ExecuteAsync()
+            Await request.ExecuteAsync()
             Return 1
         Catch ex As Exception
             checkPermission(ex.Message)
@@ -810,8 +794,7 @@ Public Class ClsSpreadSheet
             ' Clears only the values in range. The rows stay in place, so row numbers do not
             ' change; DeleteContact removes rows.
             Dim request As SpreadsheetsResource.ValuesResource.ClearRequest = service.Spreadsheets.Values.Clear(requestBody, My.Settings.SpreadSheetId, range)
-            Dim response As Data.ClearValuesResponse = Await request.ExecuteAsync()
-            Dim responseJson As String = JsonConvert.SerializeObject(response).ToString()
+            Await request.ExecuteAsync()
             Return 1
         Catch ex As Exception
             checkPermission(ex.Message)
@@ -870,10 +853,10 @@ Public Class ClsSpreadSheet
                 .EndIndex = endIndex 'The end index of the rows to delete (0-based, exclusive)
             }
         }
-        Dim BatchUpdateSpreadsheetRequest As New BatchUpdateSpreadsheetRequest With {
+        Dim batchRequest As New BatchUpdateSpreadsheetRequest With {
             .Requests = New List(Of Request) From {deleteDimensionRequest}
         }
-        Dim response As BatchUpdateSpreadsheetResponse = service.Spreadsheets.BatchUpdate(BatchUpdateSpreadsheetRequest, My.Settings.SpreadSheetId).Execute()
+        service.Spreadsheets.BatchUpdate(batchRequest, My.Settings.SpreadSheetId).Execute()
         Return 1
     End Function
 End Class
