@@ -61,21 +61,20 @@ Public Class GSheetStorage
 #Region "Read Methods"
 
     Friend Function GetAllCategories(cateType As String) As DataTable
-        Dim lstTableB As New DataTable
+        Dim dt As DataTable
         Dim Range = "Categories!A:D"
         If cateType = String.Empty Then
-            lstTableB = spSheet.ReadEntries(Range, String.Empty, String.Empty)
+            dt = spSheet.ReadEntries(Range, String.Empty, String.Empty)
 
         Else
-            lstTableB = spSheet.ReadEntries(Range, cateType, "CategoryType")
+            dt = spSheet.ReadEntries(Range, cateType, "CategoryType")
         End If
 
-        Return lstTableB
+        Return dt
     End Function
 
     Friend Function SearchForKeyContact(cont As String, val As Integer) As DataTable
-        Dim dt As DataTable = spSheet.SearchForKeyContact("MessagesHeaders!A:G", cont, "CateCellNumber", val)
-        Return dt
+        Return spSheet.SearchForKeyContact("MessagesHeaders!A:G", cont, "CateCellNumber", val)
     End Function
 
     Function GetAllMessages(messageType As String, cate As String) As DataTable
@@ -106,38 +105,33 @@ Public Class GSheetStorage
     End Function
 
     Friend Function GetAllCategories() As DataTable
-        Dim lstTableB As New DataTable
-        lstTableB = spSheet.ReadEntries("Categories!A:E", String.Empty, String.Empty)
-        Return lstTableB
+        Return spSheet.ReadEntries("Categories!A:E", String.Empty, String.Empty)
     End Function
 
     ''' <summary>
     ''' "Y" in the status column marks an active contact.
     ''' </summary>
     Friend Function GetAllActiveContacts() As DataTable
-        Dim lstTableB As New DataTable
-        lstTableB = spSheet.ReadEntries("Contacts!A:E", "Y", "status")
-        Return lstTableB
+        Return spSheet.ReadEntries("Contacts!A:E", "Y", "status")
     End Function
 
     Friend Function getContactsBy(txt As String, v As String) As DataTable
-        Dim RangeRead As String = String.Empty
-        Dim lstTableB As New DataTable
+        Dim dt As DataTable
 
         If v = "ByNo" Then
-            lstTableB = spSheet.ReadEntries("Contacts!A:D", txt, "CellNumber")
+            dt = spSheet.ReadEntries("Contacts!A:D", txt, "CellNumber")
         Else
-            lstTableB = spSheet.ReadEntries("Contacts!A:D", txt, "Name")
+            dt = spSheet.ReadEntries("Contacts!A:D", txt, "Name")
         End If
 
-        Return lstTableB
+        Return dt
     End Function
 
     ''' <summary>
     ''' Returns True when no contact row of this category has the cell number in its first column.
     ''' SaveContacts appends a new row on True and updates the existing one on False.
     ''' </summary>
-    Private Function allReadyExistsSameCate(msgDetails As MessageDetailsModel) As Boolean
+    Private Function isNewInSameCate(msgDetails As MessageDetailsModel) As Boolean
         Dim dt As DataTable
         dt = spSheet.ReadEntries("Contacts!A:F", msgDetails.CategoryName, "Category")
         If dt.Rows.Count > 0 Then
@@ -162,8 +156,7 @@ Public Class GSheetStorage
     End Function
 
     Friend Function getAllActiveRulesBySatatus(cateName As String) As DataTable
-        Dim dt As DataTable = spSheet.ReadEntries("RulesForAutoReply!A:G", cateName, "category")
-        Return dt
+        Return spSheet.ReadEntries("RulesForAutoReply!A:G", cateName, "category")
     End Function
 
     ''' <summary>
@@ -213,10 +206,10 @@ Public Class GSheetStorage
         End If
     End Function
 
-    Friend Function SearchForKeyWord(serachItem As String) As DataTable
+    Friend Function SearchForKeyWord(searchItem As String) As DataTable
         Dim dt As DataTable
-        If serachItem <> String.Empty Then
-            dt = spSheet.ReadEntries("RulesForAutoReply!A:D", serachItem, "MessageDetails")
+        If searchItem <> String.Empty Then
+            dt = spSheet.ReadEntries("RulesForAutoReply!A:D", searchItem, "MessageDetails")
         Else
             dt = spSheet.ReadEntries("RulesForAutoReply!A:D", String.Empty, String.Empty)
         End If
@@ -230,13 +223,7 @@ Public Class GSheetStorage
     End Function
 
     Friend Function GetAllActiveContactsByCategory(cate As String) As DataTable
-        Dim dt As DataTable
-        If cate = String.Empty Then
-            dt = spSheet.ReadActiveContactWithCategory("Contacts!A:K", cate)
-        Else
-            dt = spSheet.ReadActiveContactWithCategory("Contacts!A:K", cate)
-        End If
-        Return dt
+        Return spSheet.ReadActiveContactWithCategory("Contacts!A:K", cate)
     End Function
     ''' <summary>
     ''' Writes A:E only, with status "Y". Errors are swallowed, so the caller gets no sign of
@@ -251,7 +238,7 @@ Public Class GSheetStorage
             ls.Add(DateTime.Now.ToString("dd-MMM-yyyy"))
             ls.Add("Y")
             Dim RangeSave = "Contacts!A2:E"
-            Dim y = spSheet.CreateEntry(RangeSave, ls)
+            spSheet.CreateEntry(RangeSave, ls)
         Catch ex As Exception
 
         End Try
@@ -259,15 +246,8 @@ Public Class GSheetStorage
 
     Friend Function ContactExists(cnts As String) As Boolean
         Dim dt As DataTable = spSheet.ReadEntries("Contacts!A:D", cnts, "CellNumber")
-        Dim rowCount As Integer
 
         If dt.Rows.Count > 0 Then
-            rowCount = dt.Rows.Count
-        Else
-            rowCount = 0
-        End If
-
-        If rowCount > 0 Then
             Return True
         Else
             Return False
@@ -441,8 +421,7 @@ Public Class GSheetStorage
         ls.Add(DateTime.Now.ToString("dd-MMM-yyyy"))
         ls.Add(msgDetails.CateStatus)
         Dim RangeSave = "Categories!A2:F"
-        Dim cateSaved = Await spSheet.CreateEntry(RangeSave, ls)
-        Return cateSaved
+        Return Await spSheet.CreateEntry(RangeSave, ls)
     End Function
 
     ''' <summary>
@@ -502,7 +481,7 @@ Public Class GSheetStorage
     ''' blocked), F note, G to K Var1 to Var5. Blocking and re-registering write column E only.
     ''' </summary>
     Friend Async Function SaveContacts(msgDetails As MessageDetailsModel) As Task(Of Integer)
-        If allReadyExistsSameCate(msgDetails) Then
+        If isNewInSameCate(msgDetails) Then
             Try
                 Dim ls = New List(Of Object)()
                 ls.Add(msgDetails.CellNumber)
@@ -517,15 +496,13 @@ Public Class GSheetStorage
                 ls.Add(msgDetails.Var4)
                 ls.Add(msgDetails.Var5)
                 Dim RangeSave = "Contacts!A2:K"
-                Dim cntSaved = Await spSheet.CreateEntry(RangeSave, ls)
-                Return (cntSaved)
+                Return Await spSheet.CreateEntry(RangeSave, ls)
             Catch ex As Exception
 
                 Return 0
             End Try
         Else
-            Dim done = Await updateConcats(msgDetails)
-            Return (done)
+            Return Await updateContacts(msgDetails)
         End If
     End Function
 
@@ -535,11 +512,8 @@ Public Class GSheetStorage
     ''' </summary>
     Friend Async Function SaveContactRange(lst As List(Of IList(Of Object))) As Task(Of Integer)
         Try
-            Dim ls = New List(Of Object)()
-            ls.Add(lst)
             Dim RangeSave = "Contacts!A2:K"
-            Dim cntSaved = Await spSheet.CreateRangeEntry(RangeSave, lst)
-            Return (cntSaved)
+            Return Await spSheet.CreateRangeEntry(RangeSave, lst)
 
         Catch ex As Exception
             Return 0
@@ -549,7 +523,7 @@ Public Class GSheetStorage
     ''' <summary>
     ''' Writes A:F only, so Var1 to Var5 in G:K keep their old values.
     ''' </summary>
-    Private Async Function updateConcats(msgDetails As MessageDetailsModel) As Task(Of Integer)
+    Private Async Function updateContacts(msgDetails As MessageDetailsModel) As Task(Of Integer)
         Try
             Dim ls = New List(Of Object)()
             ls.Add(msgDetails.CellNumber)
@@ -562,7 +536,7 @@ Public Class GSheetStorage
             ' The row number comes from GoogleSheetHelper.RowIndex as it stands after the read
             ' above, not from dt. Keep the read before this line.
             Dim range = "contacts!A" & GoogleSheetHelper.RowIndex & ":F"
-            Return Await (spSheet.UpdateEntry(range, ls))
+            Return Await spSheet.UpdateEntry(range, ls)
         Catch ex As Exception
             Return 0
         End Try
@@ -599,8 +573,7 @@ Public Class GSheetStorage
             ls.Add(DateTime.Now.ToString("dd-MMM-yyyy"))
             ls.Add(rules.RuleCate)
             Dim RangeSave = "RulesForAutoReply!A2:G"
-            Dim done = Await spSheet.CreateEntry(RangeSave, ls)
-            Return (done)
+            Return Await spSheet.CreateEntry(RangeSave, ls)
         Catch ex As Exception
             Return 0
         End Try
@@ -618,8 +591,7 @@ Public Class GSheetStorage
             Dim range = "contacts!E" + dt.Rows(0)("index").ToString()
             Dim ls = New List(Of Object)()
             ls.Add("N")
-            Dim saved = Await spSheet.UpdateEntry(range, ls)
-            Return saved
+            Return Await spSheet.UpdateEntry(range, ls)
         Catch ex As Exception
             Return 0
         End Try
@@ -630,12 +602,11 @@ Public Class GSheetStorage
     ''' The row to delete comes from GoogleSheetHelper.RowIndex after the read above, and only
     ''' column A of that row is given.
     ''' </summary>
-    Friend Async Function RemoveMessagesByCell(cellNumer As String) As Task(Of Integer)
+    Friend Async Function RemoveMessagesByCell(cellNumber As String) As Task(Of Integer)
         Try
-            Dim dt = spSheet.ReadEntries("MessagesHeaders!A:D", cellNumer, "CateCellNumber")
+            Dim dt = spSheet.ReadEntries("MessagesHeaders!A:D", cellNumber, "CateCellNumber")
             Dim range = "MessagesHeaders!A" & GoogleSheetHelper.RowIndex
-            Dim done = Await spSheet.DeleteEntry(range)
-            Return done
+            Return Await spSheet.DeleteEntry(range)
         Catch ex As Exception
             Return 0
         End Try
@@ -699,13 +670,13 @@ Public Class GSheetStorage
             msgDetails.Var4 = ""
             msgDetails.Var5 = ""
 
-            Dim saved = Await Me.SaveContacts(msgDetails)
+            Await Me.SaveContacts(msgDetails)
         ElseIf status.ToUpper = "remove".ToUpper Then
             Dim dt As DataTable = getAllContactsByCell(li.Tag.ToString())
             ' dt is Nothing when the lookup failed, so "?." skips the block in that case as well
             ' as when there are no rows.
             If dt?.Rows.Count > 0 Then
-                Dim Done = Await AddContactsToBlckkList(dt)
+                Await AddContactsToBlckkList(dt)
             End If
         End If
 
@@ -738,12 +709,10 @@ Public Class GSheetStorage
     End Function
 
     Public Async Function DeleteContact(startIndex As Integer, endIndex As Integer) As Task(Of Integer)
-        Dim i As Integer = Await spSheet.DeleteContact(startIndex, endIndex)
-        Return i
+        Return Await spSheet.DeleteContact(startIndex, endIndex)
     End Function
     Public Async Function DeleteContactPermanentlyByRange(range As String) As Task(Of Integer)
-        Dim i As Integer = Await spSheet.DeleteEntry(range)
-        Return i
+        Return Await spSheet.DeleteEntry(range)
     End Function
 
     ''' <summary>
@@ -751,7 +720,6 @@ Public Class GSheetStorage
     ''' CateName, column F. The message type is always "R".
     ''' </summary>
     Private Async Sub SaveReceivedMessage(li As ListViewItem)
-        Dim inserted As Integer = 0
         Dim msgDetails As New MessageDetailsModel()
         msgDetails.CellNumber = li.Tag.ToString()
 
@@ -774,7 +742,7 @@ Public Class GSheetStorage
         msgDetails.CateName = "AutoSaved"
         msgDetails.CreatedDate = DateTime.Now
         msgDetails.Note = "-"
-        inserted = Await SaveMessages(msgDetails)
+        Await SaveMessages(msgDetails)
     End Sub
 
 End Class
