@@ -58,7 +58,7 @@ Partial Class FrmDatabaseImage
         Me.rdCategName = New System.Windows.Forms.RadioButton()
         Me.tbMessagesHeaders = New System.Windows.Forms.TabPage()
         Me.Panel7 = New System.Windows.Forms.Panel()
-        Me.lstMesssages = New System.Windows.Forms.ListView()
+        Me.lstMessages = New System.Windows.Forms.ListView()
         Me.colMSno = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.colMCategoryName = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.colMCateCellNO = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
@@ -73,7 +73,7 @@ Partial Class FrmDatabaseImage
         Me.rdMsgCategory = New System.Windows.Forms.RadioButton()
         Me.rdMsgtype = New System.Windows.Forms.RadioButton()
         Me.rdMsgMessage = New System.Windows.Forms.RadioButton()
-        Me.rdMsgCetName = New System.Windows.Forms.RadioButton()
+        Me.rdMsgCateName = New System.Windows.Forms.RadioButton()
         Me.rdMsgCellNo = New System.Windows.Forms.RadioButton()
         Me.tbRulesForAutoReply = New System.Windows.Forms.TabPage()
         Me.Panel8 = New System.Windows.Forms.Panel()
@@ -90,7 +90,7 @@ Partial Class FrmDatabaseImage
         Me.btnRuleSearch = New System.Windows.Forms.Button()
         Me.txtRuleSearch = New System.Windows.Forms.TextBox()
         Me.rdRuleMsg = New System.Windows.Forms.RadioButton()
-        Me.rdRuleOparand = New System.Windows.Forms.RadioButton()
+        Me.rdRuleOperand = New System.Windows.Forms.RadioButton()
         Me.rdRuleKeyWrd = New System.Windows.Forms.RadioButton()
         Me.rdRuleName = New System.Windows.Forms.RadioButton()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
@@ -101,7 +101,7 @@ Partial Class FrmDatabaseImage
         Me.AllContactsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BlockedContactsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ExmlToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.XmlToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExcelToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TabControl1.SuspendLayout()
@@ -480,30 +480,30 @@ Partial Class FrmDatabaseImage
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Panel7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel7.Controls.Add(Me.lstMesssages)
+        Me.Panel7.Controls.Add(Me.lstMessages)
         Me.Panel7.Location = New System.Drawing.Point(0, 73)
         Me.Panel7.Name = "Panel7"
         Me.Panel7.Size = New System.Drawing.Size(861, 475)
         Me.Panel7.TabIndex = 2
         '
-        'lstMesssages
+        'lstMessages
         '
-        Me.lstMesssages.BackColor = System.Drawing.SystemColors.Window
-        Me.lstMesssages.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.lstMesssages.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.colMSno, Me.colMCategoryName, Me.colMCateCellNO, Me.colMMsgDetls, Me.colMMType, Me.colMCategory, Me.colMCDate, Me.colMStatus})
-        Me.lstMesssages.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.lstMesssages.FullRowSelect = True
-        Me.lstMesssages.GridLines = True
-        Me.lstMesssages.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
-        Me.lstMesssages.HideSelection = False
-        Me.lstMesssages.Location = New System.Drawing.Point(0, 0)
-        Me.lstMesssages.MultiSelect = False
-        Me.lstMesssages.Name = "lstMesssages"
-        Me.lstMesssages.RightToLeftLayout = True
-        Me.lstMesssages.Size = New System.Drawing.Size(859, 473)
-        Me.lstMesssages.TabIndex = 1
-        Me.lstMesssages.UseCompatibleStateImageBehavior = False
-        Me.lstMesssages.View = System.Windows.Forms.View.Details
+        Me.lstMessages.BackColor = System.Drawing.SystemColors.Window
+        Me.lstMessages.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.lstMessages.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.colMSno, Me.colMCategoryName, Me.colMCateCellNO, Me.colMMsgDetls, Me.colMMType, Me.colMCategory, Me.colMCDate, Me.colMStatus})
+        Me.lstMessages.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lstMessages.FullRowSelect = True
+        Me.lstMessages.GridLines = True
+        Me.lstMessages.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
+        Me.lstMessages.HideSelection = False
+        Me.lstMessages.Location = New System.Drawing.Point(0, 0)
+        Me.lstMessages.MultiSelect = False
+        Me.lstMessages.Name = "lstMessages"
+        Me.lstMessages.RightToLeftLayout = True
+        Me.lstMessages.Size = New System.Drawing.Size(859, 473)
+        Me.lstMessages.TabIndex = 1
+        Me.lstMessages.UseCompatibleStateImageBehavior = False
+        Me.lstMessages.View = System.Windows.Forms.View.Details
         '
         'colMSno
         '
@@ -554,7 +554,7 @@ Partial Class FrmDatabaseImage
         Me.Panel4.Controls.Add(Me.rdMsgCategory)
         Me.Panel4.Controls.Add(Me.rdMsgtype)
         Me.Panel4.Controls.Add(Me.rdMsgMessage)
-        Me.Panel4.Controls.Add(Me.rdMsgCetName)
+        Me.Panel4.Controls.Add(Me.rdMsgCateName)
         Me.Panel4.Controls.Add(Me.rdMsgCellNo)
         Me.Panel4.Location = New System.Drawing.Point(0, 0)
         Me.Panel4.Name = "Panel4"
@@ -620,17 +620,17 @@ Partial Class FrmDatabaseImage
         Me.rdMsgMessage.Text = "By Message"
         Me.rdMsgMessage.UseVisualStyleBackColor = True
         '
-        'rdMsgCetName
+        'rdMsgCateName
         '
-        Me.rdMsgCetName.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.rdMsgCetName.AutoSize = True
-        Me.rdMsgCetName.Location = New System.Drawing.Point(684, 3)
-        Me.rdMsgCetName.Name = "rdMsgCetName"
-        Me.rdMsgCetName.Size = New System.Drawing.Size(68, 17)
-        Me.rdMsgCetName.TabIndex = 2
-        Me.rdMsgCetName.TabStop = True
-        Me.rdMsgCetName.Text = "By Name"
-        Me.rdMsgCetName.UseVisualStyleBackColor = True
+        Me.rdMsgCateName.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.rdMsgCateName.AutoSize = True
+        Me.rdMsgCateName.Location = New System.Drawing.Point(684, 3)
+        Me.rdMsgCateName.Name = "rdMsgCateName"
+        Me.rdMsgCateName.Size = New System.Drawing.Size(68, 17)
+        Me.rdMsgCateName.TabIndex = 2
+        Me.rdMsgCateName.TabStop = True
+        Me.rdMsgCateName.Text = "By Name"
+        Me.rdMsgCateName.UseVisualStyleBackColor = True
         '
         'rdMsgCellNo
         '
@@ -731,7 +731,7 @@ Partial Class FrmDatabaseImage
         Me.Panel5.Controls.Add(Me.btnRuleSearch)
         Me.Panel5.Controls.Add(Me.txtRuleSearch)
         Me.Panel5.Controls.Add(Me.rdRuleMsg)
-        Me.Panel5.Controls.Add(Me.rdRuleOparand)
+        Me.Panel5.Controls.Add(Me.rdRuleOperand)
         Me.Panel5.Controls.Add(Me.rdRuleKeyWrd)
         Me.Panel5.Controls.Add(Me.rdRuleName)
         Me.Panel5.Location = New System.Drawing.Point(0, 0)
@@ -774,17 +774,17 @@ Partial Class FrmDatabaseImage
         Me.rdRuleMsg.Text = "By Message"
         Me.rdRuleMsg.UseVisualStyleBackColor = True
         '
-        'rdRuleOparand
+        'rdRuleOperand
         '
-        Me.rdRuleOparand.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.rdRuleOparand.AutoSize = True
-        Me.rdRuleOparand.Location = New System.Drawing.Point(578, 3)
-        Me.rdRuleOparand.Name = "rdRuleOparand"
-        Me.rdRuleOparand.Size = New System.Drawing.Size(81, 17)
-        Me.rdRuleOparand.TabIndex = 2
-        Me.rdRuleOparand.TabStop = True
-        Me.rdRuleOparand.Text = "By Operand"
-        Me.rdRuleOparand.UseVisualStyleBackColor = True
+        Me.rdRuleOperand.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.rdRuleOperand.AutoSize = True
+        Me.rdRuleOperand.Location = New System.Drawing.Point(578, 3)
+        Me.rdRuleOperand.Name = "rdRuleOperand"
+        Me.rdRuleOperand.Size = New System.Drawing.Size(81, 17)
+        Me.rdRuleOperand.TabIndex = 2
+        Me.rdRuleOperand.TabStop = True
+        Me.rdRuleOperand.Text = "By Operand"
+        Me.rdRuleOperand.UseVisualStyleBackColor = True
         '
         'rdRuleKeyWrd
         '
@@ -857,16 +857,16 @@ Partial Class FrmDatabaseImage
         '
         'ExportToolStripMenuItem
         '
-        Me.ExportToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExmlToolStripMenuItem, Me.ExcelToolStripMenuItem})
+        Me.ExportToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.XmlToolStripMenuItem, Me.ExcelToolStripMenuItem})
         Me.ExportToolStripMenuItem.Name = "ExportToolStripMenuItem"
         Me.ExportToolStripMenuItem.Size = New System.Drawing.Size(43, 20)
         Me.ExportToolStripMenuItem.Text = "ייצוא"
         '
-        'ExmlToolStripMenuItem
+        'XmlToolStripMenuItem
         '
-        Me.ExmlToolStripMenuItem.Name = "ExmlToolStripMenuItem"
-        Me.ExmlToolStripMenuItem.Size = New System.Drawing.Size(101, 22)
-        Me.ExmlToolStripMenuItem.Text = "Exml"
+        Me.XmlToolStripMenuItem.Name = "XmlToolStripMenuItem"
+        Me.XmlToolStripMenuItem.Size = New System.Drawing.Size(101, 22)
+        Me.XmlToolStripMenuItem.Text = "Exml"
         '
         'ExcelToolStripMenuItem
         '
@@ -953,13 +953,13 @@ Partial Class FrmDatabaseImage
     Friend WithEvents rdMsgCategory As System.Windows.Forms.RadioButton
     Friend WithEvents rdMsgtype As System.Windows.Forms.RadioButton
     Friend WithEvents rdMsgMessage As System.Windows.Forms.RadioButton
-    Friend WithEvents rdMsgCetName As System.Windows.Forms.RadioButton
+    Friend WithEvents rdMsgCateName As System.Windows.Forms.RadioButton
     Friend WithEvents rdMsgCellNo As System.Windows.Forms.RadioButton
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
     Friend WithEvents btnRuleSearch As System.Windows.Forms.Button
     Friend WithEvents txtRuleSearch As System.Windows.Forms.TextBox
     Friend WithEvents rdRuleMsg As System.Windows.Forms.RadioButton
-    Friend WithEvents rdRuleOparand As System.Windows.Forms.RadioButton
+    Friend WithEvents rdRuleOperand As System.Windows.Forms.RadioButton
     Friend WithEvents rdRuleKeyWrd As System.Windows.Forms.RadioButton
     Friend WithEvents rdRuleName As System.Windows.Forms.RadioButton
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
@@ -970,7 +970,7 @@ Partial Class FrmDatabaseImage
     Friend WithEvents colCCDate As System.Windows.Forms.ColumnHeader
     Friend WithEvents colCStatus As System.Windows.Forms.ColumnHeader
     Friend WithEvents Panel7 As System.Windows.Forms.Panel
-    Friend WithEvents lstMesssages As System.Windows.Forms.ListView
+    Friend WithEvents lstMessages As System.Windows.Forms.ListView
     Friend WithEvents colMCategoryName As System.Windows.Forms.ColumnHeader
     Friend WithEvents colMCateCellNO As System.Windows.Forms.ColumnHeader
     Friend WithEvents colMMsgDetls As System.Windows.Forms.ColumnHeader
@@ -994,7 +994,7 @@ Partial Class FrmDatabaseImage
     Friend WithEvents AllContactsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BlockedContactsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExmlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents XmlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents colCntcType As System.Windows.Forms.ColumnHeader

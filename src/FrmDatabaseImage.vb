@@ -9,18 +9,17 @@ Public Class FrmDatabaseImage
         If Not isDbFileFound() Then
             Exit Sub
         End If
-        If Not NonCheckedRadioFound(Panel1) Then
+        If Not IsAnyRadioChecked(Panel1) Then
             Exit Sub
         End If
-        If Not IsCheckedRadioFound(Panel1, txtContactsSearching) Then
+        If Not IsSearchTextGiven(Panel1, txtContactsSearching) Then
             Exit Sub
         End If
 
         ' Only the field of the checked radio button gets the trimmed text and the rest stay
         ' empty, so the search uses one field at a time.
         Dim contacts As Contacts = GetContactsValues()
-        Dim dt As New DataTable
-        dt = dbServices.GetSearchedContacts(contacts)
+        Dim dt As DataTable = dbServices.GetSearchedContacts(contacts)
         If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
             LoadItemsToList(dt)
         Else
@@ -35,7 +34,7 @@ Public Class FrmDatabaseImage
             ' This builds the contact row in the column order of lstContacts. The menu handlers
             ' read cell number, type and status back by index (1, 3, 6), so reordering these
             ' SubItems.Add calls breaks them.
-            obj = New ListViewItem(lstContacts.Items.Count + 1.ToString())
+            obj = New ListViewItem((lstContacts.Items.Count + 1).ToString())
             Dim number As String = dr("CellNumber").ToString()
             If number.Contains("@c.us") Then
                 number = number.Replace("@c.us", String.Empty)
@@ -44,13 +43,13 @@ Public Class FrmDatabaseImage
                 number = number.Replace("@g.us", String.Empty)
                 value = "Group"
             End If
-            obj.SubItems.Add(number.ToString())
+            obj.SubItems.Add(number)
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("Name").ToString()), String.Empty, dr("Name").ToString()))
             obj.SubItems.Add(value)
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("Category").ToString()), String.Empty, dr("Category").ToString()))
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("CellNote").ToString()), String.Empty, dr("CellNote").ToString()))
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("Status").ToString()), String.Empty, dr("Status").ToString()))
-            obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("CreatedDate")), String.Empty, CType(dr("CreatedDate"), Object)))
+            obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("CreatedDate")), String.Empty, dr("CreatedDate")))
             lstContacts.Items.Add(obj)
         Next
     End Sub
@@ -67,27 +66,27 @@ Public Class FrmDatabaseImage
     ''' This returns True as soon as any radio button in the panel is checked. Otherwise it shows
     ''' the localized warning and returns False.
     ''' </summary>
-    Private Function NonCheckedRadioFound(pnl As Panel) As Boolean
-        Dim radioBtn As Boolean = False
+    Private Function IsAnyRadioChecked(pnl As Panel) As Boolean
+        Dim checkedFound As Boolean = False
         For Each ctrl As Control In pnl.Controls
             If TypeOf ctrl Is RadioButton Then
                 Dim rdbtn As RadioButton = CType(ctrl, RadioButton)
                 If rdbtn.Checked Then
-                    radioBtn = True
+                    checkedFound = True
                     Exit For
                 End If
             End If
         Next
-        If radioBtn = False Then
+        If checkedFound = False Then
             MsgBox(Language.GetLangbyKey("Non_Of_Checked_Rd_Btn"), MsgBoxStyle.Exclamation, ModuleConfig.ApplicationTitle)
         End If
-        Return radioBtn
+        Return checkedFound
     End Function
     ''' <summary>
     ''' The message joins the checked button's caption with the localized "required" text, so it
     ''' names the field the user picked.
     ''' </summary>
-    Private Function IsCheckedRadioFound(pnl As Panel, txt As TextBox) As Boolean
+    Private Function IsSearchTextGiven(pnl As Panel, txt As TextBox) As Boolean
         For Each ctrl As Control In pnl.Controls
             If TypeOf ctrl Is RadioButton Then
                 Dim rdbtn As RadioButton = CType(ctrl, RadioButton)
@@ -103,10 +102,10 @@ Public Class FrmDatabaseImage
         If Not isDbFileFound() Then
             Exit Sub
         End If
-        If Not NonCheckedRadioFound(Panel3) Then
+        If Not IsAnyRadioChecked(Panel3) Then
             Exit Sub
         End If
-        If Not IsCheckedRadioFound(Panel3, txtCategorySearch) Then
+        If Not IsSearchTextGiven(Panel3, txtCategorySearch) Then
             Exit Sub
         End If
 
@@ -115,8 +114,7 @@ Public Class FrmDatabaseImage
         msgDetails.CategoryType = IIf(rdCategoryType.Checked, txtCategorySearch.Text.Trim(), String.Empty)
         msgDetails.CategoryName = IIf(rdCategName.Checked, txtCategorySearch.Text.Trim(), String.Empty)
         msgDetails.CateStatus = IIf(rdCateStatus.Checked, txtCategorySearch.Text.Trim(), String.Empty)
-        Dim dt As New DataTable
-        dt = dbServices.GetSearchedCategories(msgDetails)
+        Dim dt As DataTable = dbServices.GetSearchedCategories(msgDetails)
         If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
             LoadCategoriesToList(dt)
         Else
@@ -127,22 +125,22 @@ Public Class FrmDatabaseImage
         Dim obj As ListViewItem
         lstCategories.Items.Clear()
         For Each dr As DataRow In dt.Rows
-            obj = New ListViewItem(lstCategories.Items.Count + 1.ToString())
+            obj = New ListViewItem((lstCategories.Items.Count + 1).ToString())
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("CategoryName").ToString()), String.Empty, dr("CategoryName").ToString()))
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("CategoryType").ToString()), String.Empty, dr("CategoryType").ToString()))
-            obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("CreatedDate")), String.Empty, CType(dr("CreatedDate"), Object)))
+            obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("CreatedDate")), String.Empty, dr("CreatedDate")))
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("Status").ToString()), String.Empty, dr("Status").ToString()))
             lstCategories.Items.Add(obj)
         Next
     End Sub
-    Private Sub tbnRuleSearch_Click(sender As Object, e As EventArgs) Handles btnRuleSearch.Click
+    Private Sub btnRuleSearch_Click(sender As Object, e As EventArgs) Handles btnRuleSearch.Click
         If Not isDbFileFound() Then
             Exit Sub
         End If
-        If Not NonCheckedRadioFound(Panel5) Then
+        If Not IsAnyRadioChecked(Panel5) Then
             Exit Sub
         End If
-        If Not IsCheckedRadioFound(Panel5, txtRuleSearch) Then
+        If Not IsSearchTextGiven(Panel5, txtRuleSearch) Then
             Exit Sub
         End If
 
@@ -150,10 +148,9 @@ Public Class FrmDatabaseImage
         Dim rulesModel As New ClsRuleModel
         rulesModel.RuleName = IIf(rdRuleName.Checked, txtRuleSearch.Text.Trim(), String.Empty)
         rulesModel.RuleKeyword = IIf(rdRuleKeyWrd.Checked, txtRuleSearch.Text.Trim(), String.Empty)
-        rulesModel.Operand = IIf(rdRuleOparand.Checked, txtRuleSearch.Text.Trim(), String.Empty)
+        rulesModel.Operand = IIf(rdRuleOperand.Checked, txtRuleSearch.Text.Trim(), String.Empty)
         rulesModel.RuleMessage = IIf(rdRuleMsg.Checked, txtRuleSearch.Text.Trim(), String.Empty)
-        Dim dt As New DataTable
-        dt = dbServices.GetSearchedRules(rulesModel)
+        Dim dt As DataTable = dbServices.GetSearchedRules(rulesModel)
         If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
             LoadItemsToRulesList(dt)
         Else
@@ -164,13 +161,13 @@ Public Class FrmDatabaseImage
         Dim obj As ListViewItem
         lstRules.Items.Clear()
         For Each dr As DataRow In dt.Rows
-            obj = New ListViewItem(lstRules.Items.Count + 1.ToString())
+            obj = New ListViewItem((lstRules.Items.Count + 1).ToString())
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("RulesName").ToString()), String.Empty, dr("RulesName").ToString()))
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("KeyWord").ToString()), String.Empty, dr("KeyWord").ToString()))
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("Operand").ToString()), String.Empty, dr("Operand").ToString()))
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("Status").ToString()), String.Empty, dr("Status").ToString()))
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("RuleMessage").ToString()), String.Empty, dr("RuleMessage").ToString()))
-            obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("CreatedDate")), String.Empty, CType(dr("CreatedDate"), Object)))
+            obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("CreatedDate")), String.Empty, dr("CreatedDate")))
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("Category").ToString()), String.Empty, dr("Category").ToString()))
             lstRules.Items.Add(obj)
         Next
@@ -179,10 +176,10 @@ Public Class FrmDatabaseImage
         If Not isDbFileFound() Then
             Exit Sub
         End If
-        If Not NonCheckedRadioFound(Panel4) Then
+        If Not IsAnyRadioChecked(Panel4) Then
             Exit Sub
         End If
-        If Not IsCheckedRadioFound(Panel4, txtMessagesSearch) Then
+        If Not IsSearchTextGiven(Panel4, txtMessagesSearch) Then
             Exit Sub
         End If
 
@@ -193,9 +190,8 @@ Public Class FrmDatabaseImage
         msgDetails.MessageBody = IIf(rdMsgMessage.Checked, txtMessagesSearch.Text.Trim(), String.Empty)
         msgDetails.MessageType = IIf(rdMsgtype.Checked, txtMessagesSearch.Text.Trim(), String.Empty)
         msgDetails.CategoryName = IIf(rdMsgCategory.Checked, txtMessagesSearch.Text.Trim(), String.Empty)
-        msgDetails.CateName = IIf(rdMsgCetName.Checked, txtMessagesSearch.Text.Trim(), String.Empty)
-        Dim dt As New DataTable
-        dt = dbServices.GetSearchedMessages(msgDetails)
+        msgDetails.CateName = IIf(rdMsgCateName.Checked, txtMessagesSearch.Text.Trim(), String.Empty)
+        Dim dt As DataTable = dbServices.GetSearchedMessages(msgDetails)
         If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
             LoadMessagesToList(dt)
         Else
@@ -204,18 +200,18 @@ Public Class FrmDatabaseImage
     End Sub
     Private Sub LoadMessagesToList(dt As DataTable)
         Dim obj As ListViewItem
-        lstMesssages.Items.Clear()
+        lstMessages.Items.Clear()
         For Each dr As DataRow In dt.Rows
-            obj = New ListViewItem(lstMesssages.Items.Count + 1.ToString())
+            obj = New ListViewItem((lstMessages.Items.Count + 1).ToString())
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("CateName").ToString()), String.Empty, dr("CateName").ToString()))
             ' The suffix is stripped for display only, the same way as on the contacts tab.
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("CateCellNumber").ToString()), String.Empty, dr("CateCellNumber").ToString().Replace("@c.us", "").Replace("@g.us", "")))
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("MessageDetails").ToString()), String.Empty, dr("MessageDetails").ToString()))
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("MessageType").ToString()), String.Empty, dr("MessageType").ToString()))
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("MassageCategory").ToString()), String.Empty, dr("MassageCategory").ToString()))
-            obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("CreatedDate")), String.Empty, CType(dr("CreatedDate"), Object)))
+            obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("CreatedDate")), String.Empty, dr("CreatedDate")))
             obj.SubItems.Add(IIf(String.IsNullOrEmpty(dr("Status").ToString()), String.Empty, dr("Status").ToString()))
-            lstMesssages.Items.Add(obj)
+            lstMessages.Items.Add(obj)
         Next
     End Sub
 
@@ -225,23 +221,23 @@ Public Class FrmDatabaseImage
 
     Private Sub lstContacts_MouseClick(sender As Object, e As MouseEventArgs) Handles lstContacts.MouseClick
         If (e.Button = System.Windows.Forms.MouseButtons.Right) Then
-            ShowPoupMenu(e)
+            ShowPopupMenu(e)
         End If
     End Sub
     ''' <summary>
     ''' A new context menu is built on every right-click, and its click handlers are attached after
     ''' it is shown.
     ''' </summary>
-    Private Sub ShowPoupMenu(e As MouseEventArgs)
+    Private Sub ShowPopupMenu(e As MouseEventArgs)
         Dim cMenu As New ContextMenuStrip()
         cMenu.Font = New System.Drawing.Font("Tahoma", 8)
         cMenu.ForeColor = System.Drawing.Color.White
         cMenu.BackColor = System.Drawing.Color.Gray
 
-        Dim mnuToolStripMenuItem6 As New ToolStripMenuItem("Menu")
-        mnuToolStripMenuItem6.Text = "Block contact"
-        mnuToolStripMenuItem6.Font = New System.Drawing.Font("Tahoma", 8)
-        mnuToolStripMenuItem6.TextAlign = System.Drawing.ContentAlignment.BottomRight
+        Dim mnuToolStripMenuItemBlock As New ToolStripMenuItem("Menu")
+        mnuToolStripMenuItemBlock.Text = "Block contact"
+        mnuToolStripMenuItemBlock.Font = New System.Drawing.Font("Tahoma", 8)
+        mnuToolStripMenuItemBlock.TextAlign = System.Drawing.ContentAlignment.BottomRight
 
         Dim mnuToolStripMenuItemAddNote As New ToolStripMenuItem("Menu")
         mnuToolStripMenuItemAddNote.Text = "Add Contact Note"
@@ -253,24 +249,24 @@ Public Class FrmDatabaseImage
         mnuToolStripMenuItemReActive.Font = New System.Drawing.Font("Tahoma", 8)
         mnuToolStripMenuItemReActive.TextAlign = System.Drawing.ContentAlignment.BottomRight
 
-        Dim mnuToolStripMenuItem8 As New ToolStripMenuItem("Menu")
-        mnuToolStripMenuItem8.Text = "Delete"
-        mnuToolStripMenuItem8.Font = New System.Drawing.Font("Tahoma", 8)
-        mnuToolStripMenuItem8.TextAlign = System.Drawing.ContentAlignment.BottomRight
+        Dim mnuToolStripMenuItemDelete As New ToolStripMenuItem("Menu")
+        mnuToolStripMenuItemDelete.Text = "Delete"
+        mnuToolStripMenuItemDelete.Font = New System.Drawing.Font("Tahoma", 8)
+        mnuToolStripMenuItemDelete.TextAlign = System.Drawing.ContentAlignment.BottomRight
 
-        cMenu.Items.Add(mnuToolStripMenuItem6)
+        cMenu.Items.Add(mnuToolStripMenuItemBlock)
         cMenu.Items.Add(mnuToolStripMenuItemAddNote)
         cMenu.Items.Add(mnuToolStripMenuItemReActive)
-        cMenu.Items.Add(mnuToolStripMenuItem8)
+        cMenu.Items.Add(mnuToolStripMenuItemDelete)
 
 
         cMenu.Show(lstContacts, e.Location)
         cMenu.Show(System.Windows.Forms.Cursor.Position)
 
-        AddHandler mnuToolStripMenuItem6.Click, AddressOf removeSMenu_Click
+        AddHandler mnuToolStripMenuItemBlock.Click, AddressOf removeSMenu_Click
         AddHandler mnuToolStripMenuItemAddNote.Click, AddressOf addNoteSMenu_Click
         AddHandler mnuToolStripMenuItemReActive.Click, AddressOf reActiveSMenu_Click
-        AddHandler mnuToolStripMenuItem8.Click, AddressOf smDelete_Click
+        AddHandler mnuToolStripMenuItemDelete.Click, AddressOf smDelete_Click
     End Sub
     Private Sub addNoteSMenu_Click(sender As Object, e As EventArgs)
         If Not isDbFileFound() Then
@@ -279,7 +275,7 @@ Public Class FrmDatabaseImage
         If lstContacts.SelectedItems.Count > 0 Then
             Dim frmc = New FrmContactes
             Dim item As ListViewItem = lstContacts.SelectedItems(0)
-            Dim dt As New DataTable
+            Dim dt As DataTable
             Dim strNo As String = String.Empty
             ' The number is shown without its suffix, so the suffix is restored from the Type
             ' column before the lookup.
@@ -315,27 +311,27 @@ Public Class FrmDatabaseImage
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
-    Private Sub ExmlToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExmlToolStripMenuItem.Click
-        If Not IsListFoundEmpty() Then Exit Sub
-        ExportToEXML(TabControl1.SelectedTab.Name)
+    Private Sub XmlToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles XmlToolStripMenuItem.Click
+        If Not IsListFilled() Then Exit Sub
+        ExportToXml(TabControl1.SelectedTab.Name)
     End Sub
     ''' <summary>
     ''' The cases match the tab's Name, not its caption, ignoring case. Renaming a tab page means
     ''' updating these strings, because an unmatched name exports nothing.
     ''' </summary>
-    Private Sub ExportToEXML(tbName As String)
+    Private Sub ExportToXml(tbName As String)
         Select Case tbName.ToUpper()
             Case "tbContacts".ToUpper()
-                ExportListToExml(lstContacts)
+                ExportListToXml(lstContacts)
             Case "tbCategories".ToUpper()
-                ExportListToExml(lstCategories)
+                ExportListToXml(lstCategories)
             Case "tbMessagesHeaders".ToUpper()
-                ExportListToExml(lstMesssages)
+                ExportListToXml(lstMessages)
             Case "tbRulesForAutoReply".ToUpper()
-                ExportListToExml(lstRules)
+                ExportListToXml(lstRules)
         End Select
     End Sub
-    Private Sub ExportListToExml(lst As ListView)
+    Private Sub ExportListToXml(lst As ListView)
         Dim saveTo As New SaveFileDialog()
         saveTo.Title = "Save as XML"
         saveTo.Filter = "XML Files|*.xml"
@@ -344,14 +340,14 @@ Public Class FrmDatabaseImage
             Dim fileName As String = saveTo.FileName
             ' The table is named after the selected tab, and that name becomes the element name in
             ' the XML.
-            Dim dtLogs As New DataTable(TabControl1.SelectedTab.Name.ToString())
+            Dim dtLogs As New DataTable(TabControl1.SelectedTab.Name)
 
             Try
                 With dtLogs
                     For Col As Integer = 0 To lst.Columns.Count - 1
                         ' Column headers become the DataTable column names, so two headers with
                         ' the same text would clash.
-                        .Columns.Add(New DataColumn(lst.Columns(Col).Text.ToString(), GetType(String)))
+                        .Columns.Add(New DataColumn(lst.Columns(Col).Text, GetType(String)))
                     Next
                 End With
                 For Each item As ListViewItem In lst.Items
@@ -376,7 +372,7 @@ Public Class FrmDatabaseImage
         End If
 
     End Sub
-    Private Function IsListFoundEmpty() As Boolean
+    Private Function IsListFilled() As Boolean
         Dim found As Boolean = True
         For Each ctrl As Control In TabControl1.Controls
             If TypeOf (ctrl) Is ListView Then
@@ -393,7 +389,7 @@ Public Class FrmDatabaseImage
         Return found
     End Function
     Private Sub ExcelToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExcelToolStripMenuItem.Click
-        If Not IsListFoundEmpty() Then Exit Sub
+        If Not IsListFilled() Then Exit Sub
         ExportToExcel(TabControl1.SelectedTab.Name)
     End Sub
     ''' <summary>
@@ -406,7 +402,7 @@ Public Class FrmDatabaseImage
             Case "tbCategories".ToUpper()
                 ExportListToExcel(lstCategories)
             Case "tbMessagesHeaders".ToUpper()
-                ExportListToExcel(lstMesssages)
+                ExportListToExcel(lstMessages)
             Case "tbRulesForAutoReply".ToUpper()
                 ExportListToExcel(lstRules)
         End Select
@@ -508,9 +504,9 @@ Public Class FrmDatabaseImage
                     ' two values passed are index minus one and index itself, so an index of 5
                     ' sends 4 and 5.
                     Dim startFrom As Integer = Convert.ToInt32(dtCnt.Rows(0)("index").ToString()) - 1
-                    Dim countNo1 = Convert.ToInt32(dtCnt.Rows(0)("index").ToString())
-                    Dim delResult1 As Integer = Await dbServices.DeleteContact(startFrom, countNo1)
-                    If delResult1 > 0 Then
+                    Dim endIndex = Convert.ToInt32(dtCnt.Rows(0)("index").ToString())
+                    Dim delResult As Integer = Await dbServices.DeleteContact(startFrom, endIndex)
+                    If delResult > 0 Then
                         MsgBox(value.Replace("@c.us", "").Replace("@g.us", "") + vbNewLine + "Deleted Successfully!")
                         lstContacts.Items.Remove(selected)
                     End If
