@@ -1,7 +1,7 @@
 Public Class FormDBSetUp
 
 
-    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         Try
 
             ' Only Yes saves and restarts. No or Cancel skip saving but still reach the OK result

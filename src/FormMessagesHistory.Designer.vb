@@ -23,7 +23,7 @@ Partial Class FormMessagesHistory
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.rdContscts = New System.Windows.Forms.RadioButton()
+        Me.rdContacts = New System.Windows.Forms.RadioButton()
         Me.rdMessages = New System.Windows.Forms.RadioButton()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -47,7 +47,7 @@ Partial Class FormMessagesHistory
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.rdContscts)
+        Me.GroupBox1.Controls.Add(Me.rdContacts)
         Me.GroupBox1.Controls.Add(Me.rdMessages)
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.Label1)
@@ -60,17 +60,17 @@ Partial Class FormMessagesHistory
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         '
-        'rdContscts
+        'rdContacts
         '
-        Me.rdContscts.AutoSize = True
-        Me.rdContscts.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rdContscts.Location = New System.Drawing.Point(327, 14)
-        Me.rdContscts.Name = "rdContscts"
-        Me.rdContscts.Size = New System.Drawing.Size(52, 19)
-        Me.rdContscts.TabIndex = 16
-        Me.rdContscts.TabStop = True
-        Me.rdContscts.Text = "מספר"
-        Me.rdContscts.UseVisualStyleBackColor = True
+        Me.rdContacts.AutoSize = True
+        Me.rdContacts.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rdContacts.Location = New System.Drawing.Point(327, 14)
+        Me.rdContacts.Name = "rdContacts"
+        Me.rdContacts.Size = New System.Drawing.Size(52, 19)
+        Me.rdContacts.TabIndex = 16
+        Me.rdContacts.TabStop = True
+        Me.rdContacts.Text = "מספר"
+        Me.rdContacts.UseVisualStyleBackColor = True
         '
         'rdMessages
         '
@@ -240,7 +240,7 @@ Partial Class FormMessagesHistory
 
     Friend WithEvents GroupBox1 As GroupBox
     Friend WithEvents GroupBox2 As GroupBox
-    Friend WithEvents rdContscts As RadioButton
+    Friend WithEvents rdContacts As RadioButton
     Friend WithEvents rdMessages As RadioButton
     Friend WithEvents Label1 As Label
     Friend WithEvents txtSearch As TextBox

@@ -15,14 +15,12 @@ Public Class FormMessagesHistory
                 ' Key-phrase mode passes 1 and number mode passes 2; the designer starts with key
                 ' phrase checked.
                 dt = dbServices.SearchForKeyContact(txtSearch.Text.Trim, 1)
-            ElseIf rdContscts.Checked Then
+            ElseIf rdContacts.Checked Then
                 dt = dbServices.SearchForKeyContact(txtSearch.Text.Trim, 2)
             Else
                 MessageBox.Show("Searching mode not found", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
-            Dim itemCount As Long = 0
-
             Dim item As ListViewItem
 
 
@@ -32,7 +30,6 @@ Public Class FormMessagesHistory
                 ListReceivedMessages.Items.Clear()
 
                 For Each row In dt.Rows
-                    itemCount += 1
                     item = New ListViewItem
 
                     If Not IsDBNull(row("CreatedDate")) Then
@@ -75,18 +72,18 @@ Public Class FormMessagesHistory
             ' Late-bound COM call. If Excel is not installed, this throws and the message box in
             ' the Catch reports it.
             Dim ObjExcel = CreateObject("Excel.Application")
-            Dim StrWb = ObjExcel.Workbooks.Add
-            Dim StrSht = StrWb.activesheet
+            Dim ObjWb = ObjExcel.Workbooks.Add
+            Dim ObjSht = ObjWb.activesheet
             Dim IntCols As Integer
             For IntCols = 0 To Lw.Columns.Count - 1
-                StrSht.Cells(1, IntCols + 1) = Lw.Columns(IntCols).Text
+                ObjSht.Cells(1, IntCols + 1) = Lw.Columns(IntCols).Text
             Next
             Dim IntRow, IntCol As Integer
             For IntRow = 0 To Lw.Items.Count - 1
                 For IntCol = 0 To Lw.Items(IntRow).SubItems.Count - 1
                     ' Sheet rows start at 2 because row 1 holds the headers, and Excel indexes
                     ' from 1.
-                    StrSht.Cells(IntRow + 2, IntCol + 1) = Lw.Items(IntRow).SubItems(IntCol).Text
+                    ObjSht.Cells(IntRow + 2, IntCol + 1) = Lw.Items(IntRow).SubItems(IntCol).Text
                 Next
             Next
             ObjExcel.Cells.Select()
@@ -112,27 +109,27 @@ Public Class FormMessagesHistory
 
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then         'اذا ضغط المستخدم على حفظ
             Dim strFileName As String = SaveFileDialog1.FileName
-            Dim tables As New DataTable("MessagesHistory")
+            Dim table As New DataTable("MessagesHistory")
             Try
 
-                With tables
-                    .Columns.Add(New DataColumn("Date", Type.GetType("System.String")))
-                    .Columns.Add(New DataColumn("Contact", Type.GetType("System.String")))
-                    .Columns.Add(New DataColumn("Message", Type.GetType("System.String")))
+                With table
+                    .Columns.Add(New DataColumn("Date", GetType(String)))
+                    .Columns.Add(New DataColumn("Contact", GetType(String)))
+                    .Columns.Add(New DataColumn("Message", GetType(String)))
                 End With
                 For Each item As ListViewItem In ListReceivedMessages.Items
-                    Dim row1 As DataRow = tables.NewRow()
-                    With row1
+                    Dim row As DataRow = table.NewRow()
+                    With row
                         .Item(0) = item.Text
                         .Item(1) = item.SubItems(1).Text
                         .Item(2) = item.SubItems(2).Text
 
                     End With
-                    tables.Rows.Add(row1)
+                    table.Rows.Add(row)
                 Next
                 ' The extension is forced to .xml. WriteSchema embeds the column definitions so
                 ' the file can be read back into a DataTable.
-                tables.WriteXml(IO.Path.ChangeExtension(strFileName, ".xml"), XmlWriteMode.WriteSchema)
+                table.WriteXml(IO.Path.ChangeExtension(strFileName, ".xml"), XmlWriteMode.WriteSchema)
                 MsgBox("Success" & vbNewLine & "All messages has been exported to xml file", vbInformation, "Success")
             Catch ex As Exception
                 MsgBox(ex.Message)
@@ -171,7 +168,7 @@ Public Class FormMessagesHistory
         txtSearch.Focus()
     End Sub
 
-    Private Sub rdContscts_CheckedChanged(sender As Object, e As EventArgs) Handles rdContscts.CheckedChanged
+    Private Sub rdContacts_CheckedChanged(sender As Object, e As EventArgs) Handles rdContacts.CheckedChanged
         txtSearch.Text = String.Empty
         txtSearch.Focus()
     End Sub

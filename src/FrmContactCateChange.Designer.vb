@@ -38,7 +38,7 @@ Partial Class FrmContactCateChange
         Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.Panel4 = New System.Windows.Forms.Panel()
         Me.txtSearch = New System.Windows.Forms.TextBox()
-        Me.rdContcts = New System.Windows.Forms.RadioButton()
+        Me.rdContacts = New System.Windows.Forms.RadioButton()
         Me.rdName = New System.Windows.Forms.RadioButton()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.cmbCategory = New System.Windows.Forms.ComboBox()
@@ -208,7 +208,7 @@ Partial Class FrmContactCateChange
         '
         Me.Panel4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel4.Controls.Add(Me.txtSearch)
-        Me.Panel4.Controls.Add(Me.rdContcts)
+        Me.Panel4.Controls.Add(Me.rdContacts)
         Me.Panel4.Controls.Add(Me.rdName)
         Me.Panel4.Controls.Add(Me.Label4)
         Me.Panel4.Controls.Add(Me.cmbCategory)
@@ -226,15 +226,15 @@ Partial Class FrmContactCateChange
         Me.txtSearch.Size = New System.Drawing.Size(278, 21)
         Me.txtSearch.TabIndex = 7
         '
-        'rdContcts
+        'rdContacts
         '
-        Me.rdContcts.Location = New System.Drawing.Point(7, 68)
-        Me.rdContcts.Name = "rdContcts"
-        Me.rdContcts.Size = New System.Drawing.Size(141, 17)
-        Me.rdContcts.TabIndex = 6
-        Me.rdContcts.TabStop = True
-        Me.rdContcts.Text = "חיפוש לפי מספר"
-        Me.rdContcts.UseVisualStyleBackColor = True
+        Me.rdContacts.Location = New System.Drawing.Point(7, 68)
+        Me.rdContacts.Name = "rdContacts"
+        Me.rdContacts.Size = New System.Drawing.Size(141, 17)
+        Me.rdContacts.TabIndex = 6
+        Me.rdContacts.TabStop = True
+        Me.rdContacts.Text = "חיפוש לפי מספר"
+        Me.rdContacts.UseVisualStyleBackColor = True
         '
         'rdName
         '
@@ -348,6 +348,6 @@ Partial Class FrmContactCateChange
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents cmbCategory As System.Windows.Forms.ComboBox
     Friend WithEvents txtSearch As System.Windows.Forms.TextBox
-    Friend WithEvents rdContcts As System.Windows.Forms.RadioButton
+    Friend WithEvents rdContacts As System.Windows.Forms.RadioButton
     Friend WithEvents rdName As System.Windows.Forms.RadioButton
 End Class

@@ -13,14 +13,13 @@ Public Class FrmContactCateChange
         Button6.Text = Language.GetLangbyKey("FrmContactCateChange.Button6")
         Button5.Text = Language.GetLangbyKey("FrmContactCateChange.Button5")
         rdName.Text = Language.GetLangbyKey("FrmContactCateChange.rdName")
-        rdContcts.Text = Language.GetLangbyKey("FrmContactCateChange.rdContcts")
+        rdContacts.Text = Language.GetLangbyKey("FrmContactCateChange.rdContcts")
 
         ColumnHeader1.Text = Language.GetLangbyKey("FrmContactCateChange.ColumnHeader1")
         ColumnHeader2.Text = Language.GetLangbyKey("FrmContactCateChange.ColumnHeader2")
     End Sub
     Sub LoadCategoriesToComboBox()
-        Dim dt As New DataTable
-        dt = dbServices.GetAllCategories(String.Empty)
+        Dim dt As DataTable = dbServices.GetAllCategories(String.Empty)
 
         ' When no categories come back, the combo box and source tree keep their current contents.
         If dt.Rows.Count > 0 Then
@@ -108,8 +107,7 @@ Public Class FrmContactCateChange
         ' then.
         If cmbCategory.SelectedIndex > -1 Then
 
-            Dim dt As New DataTable
-            dt = dbServices.GetAllActiveContactsByCategory(cmbCategory.Text.Trim)
+            Dim dt As DataTable = dbServices.GetAllActiveContactsByCategory(cmbCategory.Text.Trim)
 
             lstContacts.Items.Clear()
             If Not dt Is Nothing Then
@@ -175,15 +173,15 @@ Public Class FrmContactCateChange
                     ' Every checked contact is updated once per target list, so 3 contacts and 2
                     ' target lists make 6 update calls.
                     For Each item As ListViewItem In lstContacts.CheckedItems
-                        Dim sw As New MessageDetailsModel
-                        sw.CategoryName = node.Text
+                        Dim msgDetails As New MessageDetailsModel
+                        msgDetails.CategoryName = node.Text
                         ' SubItems(1) is the number column, filled from row column 0 when the list
                         ' was loaded.
-                        sw.CellNumber = item.SubItems(1).Text
-                        sw.CreatedDate = Date.Now
+                        msgDetails.CellNumber = item.SubItems(1).Text
+                        msgDetails.CreatedDate = Date.Now
                         ' result counts the updates made, so one that lands is reported even if a
                         ' later one fails.
-                        result += Await dbServices.updateContactsCateg(sw)
+                        result += Await dbServices.updateContactsCateg(msgDetails)
 
                     Next
                 Else

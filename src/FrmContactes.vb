@@ -2,12 +2,12 @@ Public Class FrmContactes
 
     Private frmImportContactsByCat As FrmImportContactsByCat
 
-    Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles contactsBtnCancel.Click
+    Private Sub contactsBtnCancel_Click(sender As Object, e As EventArgs) Handles contactsBtnCancel.Click
         MyBase.Dispose()
     End Sub
 
     Dim dbServices As New GSheetStorage
-    Private Sub FrmCategory_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmContactes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Categories load only while the list is empty, so a repeated Load does not add
         ' duplicates.
         If cmbCates.Items.Count <= 0 Then
@@ -26,8 +26,7 @@ Public Class FrmContactes
     End Sub
 
     Public Sub LoadCategoriesToComboBox()
-        Dim Categories As New DataTable
-        Categories = dbServices.GetAllCategories("G")
+        Dim Categories As DataTable = dbServices.GetAllCategories("G")
         ' An empty result leaves the current items in place instead of clearing the list.
         If (Categories.Rows.Count > 0) Then
             cmbCates.Items.Clear()

@@ -20,8 +20,8 @@ Public Class FrmImportContactsByCat
         ' Items are cleared only when rows return, so an empty result keeps existing entries.
         If dt.Rows.Count > 0 Then
             ComboBox1.Items.Clear()
-            For Each lang In dt.Rows
-                ComboBox1.Items.Add(lang("CategoryName").ToString())
+            For Each row In dt.Rows
+                ComboBox1.Items.Add(row("CategoryName").ToString())
             Next
 
         End If
